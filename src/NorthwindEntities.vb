@@ -1,20 +1,22 @@
 Option Strict On
 Option Explicit On
 
-
+<Assembly: Global.System.Data.Entity.Core.Objects.DataClasses.EdmSchemaAttribute()>
+<Assembly: Global.System.Data.Entity.Core.Objects.DataClasses.EdmRelationshipAttribute("NorthwindModel", "FK_Order_Details_Orders", "Orders", Global.System.Data.Entity.Core.Metadata.Edm.RelationshipMultiplicity.One, GetType(Order), "Order_Details", Global.System.Data.Entity.Core.Metadata.Edm.RelationshipMultiplicity.Many, GetType(Order_Detail), True)>
+<Assembly: Global.System.Data.Entity.Core.Objects.DataClasses.EdmRelationshipAttribute("NorthwindModel", "FK_Order_Details_Products", "Products", Global.System.Data.Entity.Core.Metadata.Edm.RelationshipMultiplicity.One, GetType(Product), "Order_Details", Global.System.Data.Entity.Core.Metadata.Edm.RelationshipMultiplicity.Many, GetType(Order_Detail), True)>
 
 ''' <summary>
 ''' Context for the model's NorthwindEntities container; the name passed to every constructor
 ''' must match that container.
 ''' </summary>
 Public Class NorthwindEntities
-    Inherits Global.System.Data.Objects.ObjectContext
+    Inherits Global.System.Data.Entity.Core.Objects.ObjectContext
     
-    Private _Order_Details As Global.System.Data.Objects.ObjectQuery(Of Order_Detail)
+    Private _Order_Details As Global.System.Data.Entity.Core.Objects.ObjectQuery(Of Order_Detail)
     
-    Private _Orders As Global.System.Data.Objects.ObjectQuery(Of Order)
+    Private _Orders As Global.System.Data.Entity.Core.Objects.ObjectQuery(Of Order)
     
-    Private _Products As Global.System.Data.Objects.ObjectQuery(Of Product)
+    Private _Products As Global.System.Data.Entity.Core.Objects.ObjectQuery(Of Product)
     
     Public Sub New()
         ' Reads the connection string named NorthwindEntities from the application config
@@ -26,11 +28,11 @@ Public Class NorthwindEntities
         MyBase.New(connectionString, "NorthwindEntities")
     End Sub
     
-    Public Sub New(ByVal connection As Global.System.Data.EntityClient.EntityConnection)
+    Public Sub New(ByVal connection As Global.System.Data.Entity.Core.EntityClient.EntityConnection)
         MyBase.New(connection, "NorthwindEntities")
     End Sub
     
-    Public ReadOnly Property Order_Details() As Global.System.Data.Objects.ObjectQuery(Of Order_Detail)
+    Public ReadOnly Property Order_Details() As Global.System.Data.Entity.Core.Objects.ObjectQuery(Of Order_Detail)
         Get
             ' Created on first use and cached, so each context hands out one query object per
             ' set.
@@ -41,7 +43,7 @@ Public Class NorthwindEntities
         End Get
     End Property
     
-    Public ReadOnly Property Orders() As Global.System.Data.Objects.ObjectQuery(Of Order)
+    Public ReadOnly Property Orders() As Global.System.Data.Entity.Core.Objects.ObjectQuery(Of Order)
         Get
             If (Me._Orders Is Nothing) Then
                 Me._Orders = Me.CreateQuery(Of Order)("[Orders]")
@@ -50,7 +52,7 @@ Public Class NorthwindEntities
         End Get
     End Property
     
-    Public ReadOnly Property Products() As Global.System.Data.Objects.ObjectQuery(Of Product)
+    Public ReadOnly Property Products() As Global.System.Data.Entity.Core.Objects.ObjectQuery(Of Product)
         Get
             If (Me._Products Is Nothing) Then
                 Me._Products = Me.CreateQuery(Of Product)("[Products]")
